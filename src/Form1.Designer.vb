@@ -266,7 +266,7 @@ Partial Class Form1
         '
         'lblChk
         '
-        Me.lblChk.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lblChk.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.lblChk.AutoSize = True
         Me.lblChk.Location = New System.Drawing.Point(439, 0)
         Me.lblChk.Name = "lblChk"

@@ -286,7 +286,7 @@ Public Class Form1
         Else
             MessageBox.Show("updating engine not found" + Chr(13) + Chr(10) + "Downloading...", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Cursor = Cursors.WaitCursor
-            My.Computer.Network.DownloadFile("", CurDir() + "\update-check.exe")
+            My.Computer.Network.DownloadFile("http://author-blog.example/update-check.exe", CurDir() + "\update-check.exe")
             Cursor = Cursors.Default
             MessageBox.Show("Update engine downloaded. Starting Updater", "Download Complete", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Process.Start("update-check.exe")

@@ -250,7 +250,7 @@ Public Class Form1
         Process.Start("http://author-blog.example")
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComBoxIpsw.SelectedIndexChanged
+    Private Sub ComBoxIpsw_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComBoxIpsw.SelectedIndexChanged
         If ComBoxIpsw.SelectedItem = "iPhone 3G'S" Then
             txtIPSW.Text = "iPhone2,1"
         End If
@@ -293,7 +293,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComBoxiDen.SelectedIndexChanged
+    Private Sub ComBoxiDen_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComBoxiDen.SelectedIndexChanged
         If ComBoxiDen.SelectedItem = "A1403" Then
             lblIden.Show()
             lblIden.Text = "iPad (3rd Generation) Wi-Fi + Cellular (VZ)"

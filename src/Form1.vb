@@ -243,7 +243,7 @@ Public Class Form1
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        MessageBox.Show("This program is created by Mr.Alnonex and copy-right law's of 2014." + Chr(13) + Chr(10) + "Thanks for using " & Me.ProductName & " " & Me.ProductVersion + Chr(13) + Chr(10) + Chr(13) + Chr(10) + "To download Firmware's double-click the link shown in the TextBox.", "Help", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show("This program is created by Mr.Alnonex and copy-right law's of 2014." + vbCrLf + "Thanks for using " & Me.ProductName & " " & Me.ProductVersion + vbCrLf + vbCrLf + "To download Firmware's double-click the link shown in the TextBox.", "Help", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
@@ -284,7 +284,7 @@ Public Class Form1
         If System.IO.File.Exists("update-check.exe") Then
             Process.Start("update-check.exe")
         Else
-            MessageBox.Show("updating engine not found" + Chr(13) + Chr(10) + "Downloading...", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("updating engine not found" + vbCrLf + "Downloading...", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Cursor = Cursors.WaitCursor
             My.Computer.Network.DownloadFile("http://author-blog.example/update-check.exe", CurDir() + "\update-check.exe")
             Cursor = Cursors.Default

@@ -1,7 +1,6 @@
 Imports System.Net
 Imports System.IO
 Imports System.Management
-Imports System.Runtime.InteropServices
 Public Class Form1
     Inherits System.Windows.Forms.Form
 
